@@ -13,20 +13,25 @@ Partial Public Class Form1
         value_AI = 0
 
         port_AI = PACNET.UART.Open("")
-        ' Convert.ToInt16 throws on empty or non-numeric text, and textBox_channelNum starts
-        ' empty.
-        slot = Convert.ToInt16(Me.comboBox_slot.Text)
-        port = Convert.ToInt16(Me.comboBox_port.Text)
-        channel = Convert.ToInt16(Me.textBox_channelNum.Text)
-        totalChannel = Convert.ToInt16(Me.textBox_totalChannel.Text)
+        Try
+            ' Convert.ToInt16 throws on empty or non-numeric text, and textBox_channelNum starts
+            ' empty.
+            slot = Convert.ToInt16(Me.comboBox_slot.Text)
+            port = Convert.ToInt16(Me.comboBox_port.Text)
+            channel = Convert.ToInt16(Me.textBox_channelNum.Text)
+            totalChannel = Convert.ToInt16(Me.textBox_totalChannel.Text)
 
-        ' Slot and port are combined here but passed separately when reading the serial.
-        ret = PACNET.PAC_IO.ReadAI(port_AI, PACNET.PAC_IO.PAC_DAISY_CHAIN_WIRING_MODULE_PORT(slot, port), channel, totalChannel, value_AI)
-        Me.textBox_AIValue.Text = value_AI.ToString
-        ret = PACNET.PAC_IO.ReadAISensorSerialNumber(port_AI, slot, port, channel, sensorNum, 20)
-        ' All 20 bytes are decoded, including any zero bytes after the serial.
-        Me.textBox_sersorSN.Text = System.Text.Encoding.Default.GetString(sensorNum, 0, 20)
-        PACNET.UART.Close(port_AI)
+            ' Slot and port are combined here but passed separately when reading the serial.
+            ret = PACNET.PAC_IO.ReadAI(port_AI, PACNET.PAC_IO.PAC_DAISY_CHAIN_WIRING_MODULE_PORT(slot, port), channel, totalChannel, value_AI)
+            Me.textBox_AIValue.Text = value_AI.ToString
+            ret = PACNET.PAC_IO.ReadAISensorSerialNumber(port_AI, slot, port, channel, sensorNum, 20)
+            ' All 20 bytes are decoded, including any zero bytes after the serial.
+            Me.textBox_sersorSN.Text = System.Text.Encoding.Default.GetString(sensorNum, 0, 20)
+        Catch ex As FormatException
+            System.Windows.Forms.MessageBox.Show(ex.Message)
+        Finally
+            PACNET.UART.Close(port_AI)
+        End Try
     End Sub
 
     Private Sub Button_readAllAI_Click(ByVal sender As Object, ByVal e As EventArgs) Handles button_readAIAll.Click
@@ -38,28 +43,33 @@ Partial Public Class Form1
         Dim sensorStr As String = ""
 
         port_AI = PACNET.UART.Open("")
-        slot = Convert.ToInt16(Me.comboBox_slot.Text)
-        port = Convert.ToInt16(Me.comboBox_port.Text)
-        channel = Convert.ToInt16(Me.textBox_channelNum.Text)
-        totalChannel = Convert.ToInt16(Me.textBox_totalChannel.Text)
-        validChannel = 0
-        ValidNum = 0
+        Try
+            slot = Convert.ToInt16(Me.comboBox_slot.Text)
+            port = Convert.ToInt16(Me.comboBox_port.Text)
+            totalChannel = Convert.ToInt16(Me.textBox_totalChannel.Text)
+            validChannel = 0
+            ValidNum = 0
 
-        ret = PACNET.PAC_IO.ReadAIAllExt(port_AI, PACNET.PAC_IO.PAC_DAISY_CHAIN_WIRING_MODULE_PORT(slot, port), value_AI, 20, validChannel)
-        ' value_AI holds 20 entries, indexed 0 to 19.
-        For i = 0 To totalChannel - 1
-            ret = PACNET.PAC_IO.ReadAISensorSerialNumber(port_AI, slot, port, i, sensorNum, 20)
-            ' Stop at the first zero byte so only the text before it is decoded.
-            For loopParam As Integer = 0 To 19
-                If (sensorNum(loopParam) = 0) Then
-                    ValidNum = loopParam
-                    Exit For
-                End If
-            Next loopParam
-            sensorStr = System.Text.Encoding.Default.GetString(sensorNum, 0, ValidNum)
+            ret = PACNET.PAC_IO.ReadAIAllExt(port_AI, PACNET.PAC_IO.PAC_DAISY_CHAIN_WIRING_MODULE_PORT(slot, port), value_AI, 20, validChannel)
+            ' value_AI holds 20 entries, indexed 0 to 19.
+            For i = 0 To Math.Min(totalChannel - 1, UBound(value_AI))
+                ret = PACNET.PAC_IO.ReadAISensorSerialNumber(port_AI, slot, port, i, sensorNum, 20)
+                ValidNum = 20
+                ' Stop at the first zero byte so only the text before it is decoded.
+                For loopParam As Integer = 0 To 19
+                    If (sensorNum(loopParam) = 0) Then
+                        ValidNum = loopParam
+                        Exit For
+                    End If
+                Next loopParam
+                sensorStr = System.Text.Encoding.Default.GetString(sensorNum, 0, ValidNum)
 
-            Console.WriteLine("channel " & i & " ,value : " & value_AI(i) & " [ " & sensorStr & " ]")
-        Next i
-        PACNET.UART.Close(port_AI)
+                Console.WriteLine("channel " & i & " ,value : " & value_AI(i) & " [ " & sensorStr & " ]")
+            Next i
+        Catch ex As FormatException
+            System.Windows.Forms.MessageBox.Show(ex.Message)
+        Finally
+            PACNET.UART.Close(port_AI)
+        End Try
     End Sub
 End Class
