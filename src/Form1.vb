@@ -35,7 +35,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Button_readAllAI_Click(ByVal sender As Object, ByVal e As EventArgs) Handles button_readAIAll.Click
-        Dim ret, slot, channel, totalChannel, port As Integer
+        Dim ret, slot, totalChannel, port As Integer
         Dim port_AI As IntPtr
         Dim value_AI(19) As Single
         Dim validChannel, i, ValidNum As Integer
