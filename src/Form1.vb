@@ -56,12 +56,12 @@ Partial Public Class Form1
                 ret = PACNET.PAC_IO.ReadAISensorSerialNumber(port_AI, slot, port, i, sensorNum, 20)
                 ValidNum = 20
                 ' Stop at the first zero byte so only the text before it is decoded.
-                For loopParam As Integer = 0 To 19
-                    If (sensorNum(loopParam) = 0) Then
-                        ValidNum = loopParam
+                For byteIndex As Integer = 0 To 19
+                    If (sensorNum(byteIndex) = 0) Then
+                        ValidNum = byteIndex
                         Exit For
                     End If
-                Next loopParam
+                Next byteIndex
                 sensorStr = System.Text.Encoding.Default.GetString(sensorNum, 0, ValidNum)
 
                 Console.WriteLine("channel " & i & " ,value : " & value_AI(i) & " [ " & sensorStr & " ]")
